@@ -19,9 +19,9 @@ Public Class Form1
         'Starts or continues the quiz
         Dim rand_nump As New Random
 
-        ' Random.Next excludes its upper bound, so np is 1 to 19. A new Random is built on every
+        ' Random.Next excludes its upper bound, so np is 1 to 20. A new Random is built on every
         ' click.
-        np = rand_nump.Next(1, 20)
+        np = rand_nump.Next(1, 21)
         Label14.Text = "  total = 1 + 2 + 3 + 4 + 5 + ... + 99           "
 
         Label2.Visible = True

@@ -67,7 +67,8 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub EnterHwSystem_ShowsProgramAndStartsCountdown()
-        Using f As Form1 = Open()
+        ' "> 1" is shown only by program 20, the last that the draw can give.
+        Using f As Form1 = Open("TextBox3", "> 1")
             Assert.False(f.txtInstr.Visible)
             Assert.False(f.txtStntNum.Visible)
             For Each box As TextBox In {f.TextBox1, f.TextBox2, f.TextBox3, f.TextBox4, f.TextBox6}
