@@ -271,7 +271,9 @@ Public Class Form1
 
                     Case Else
                         ' A second wrong choice uses up an attempt the same way a wrong Confirm
-                        ' does, including the final score at the fifth.
+                        ' does, including the final score at the fifth, and stops the clock
+                        ' before the message box, so a tick cannot time out the program too.
+                        Timer1.Enabled = False
                         attempts += 1
                         MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
                         TextBox8.Visible = True
@@ -315,6 +317,7 @@ Public Class Form1
                         nt += 1
 
                     Case Else
+                        Timer1.Enabled = False
                         attempts += 1
                         MsgBox("That was your last chance. Only 2 attempts allowed..", , "Hint")
                         TextBox8.Visible = True
@@ -367,6 +370,7 @@ Public Class Form1
                         nt += 1
 
                     Case Else
+                        Timer1.Enabled = False
                         attempts += 1
                         MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
                         TextBox8.Visible = True
@@ -413,6 +417,7 @@ Public Class Form1
                         nt += 1
 
                     Case Else
+                        Timer1.Enabled = False
                         attempts += 1
                         MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
                         TextBox8.Visible = True
@@ -452,6 +457,7 @@ Public Class Form1
                         nt += 1
 
                     Case Else
+                        Timer1.Enabled = False
                         attempts += 1
                         MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
                         TextBox8.Visible = True
@@ -489,13 +495,13 @@ Public Class Form1
                 TextBox4.Text = "total = total + i"
                 TextBox6.Text = "i = i + 1"
             Case 2
-                TextBox1.Text = "1"
+                TextBox1.Text = "0"
                 TextBox2.Text = "1"
                 TextBox3.Text = "<=100"
                 TextBox4.Text = "total = total + i"
                 TextBox6.Text = "i = i + 1"
             Case 3
-                TextBox1.Text = "1"
+                TextBox1.Text = "0"
                 TextBox2.Text = "1"
                 TextBox3.Text = "< 100"
                 TextBox4.Text = "total = i"
@@ -551,7 +557,7 @@ Public Class Form1
                 TextBox6.Text = "total = total + i"
             Case 12
                 TextBox1.Text = "0"
-                TextBox2.Text = "200"
+                TextBox2.Text = "198"
                 TextBox3.Text = "> 0"
                 TextBox4.Text = "total = total + i"
                 TextBox6.Text = "i = i - 2"

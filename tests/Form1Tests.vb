@@ -104,6 +104,7 @@ Public Class Form1Tests
             Click(f.TextBox3)
             Assert.Equal({"Hint", "Hint"}, captions)
             Assert.Equal("1 out of 5 attempts over.", f.TextBox8.Text)
+            Assert.False(f.Timer1.Enabled)
             Assert.False(f.TextBox6.Visible)
             Assert.Equal("Next Program", f.Button1.Text)
             Assert.True(f.Button1.Visible)
@@ -127,6 +128,40 @@ Public Class Form1Tests
             Assert.Equal("INCORRECT. 1 out of 5 attempts over. ", f.TextBox8.Text)
             Assert.True(f.Button1.Visible)
             Assert.Equal("Next Program", f.Button1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Confirm_AcceptedFixSumsOneToNinetyNine()
+        ' Programs 2 and 3, fixed as accepted, add i from the shown start up to 99.
+        For Each fix As String() In {({"TextBox3", "<=100", "<100"}), ({"TextBox4", "total = i", "total+=i"})}
+            Using f As Form1 = Open(fix(0), fix(1))
+                f.Controls(fix(0)).Text = fix(2)
+                f.Button2.PerformClick()
+                Assert.Equal("CORRECT. ", f.TextBox8.Text)
+                Dim total As Integer = CInt(f.TextBox1.Text)
+                For i As Integer = CInt(f.TextBox2.Text) To 99
+                    total += i
+                Next
+                Assert.Equal(4950, total)
+            End Using
+        Next
+        ' Program 12 is the only one with "total = total + i", total 0 and "i = i - 2". Fixed as
+        ' accepted, it adds i / 2 while i > 0.
+        Dim p12 As Form1 = Open("TextBox4", "total = total + i")
+        Do Until p12.TextBox1.Text = "0" AndAlso p12.TextBox6.Text = "i = i - 2"
+            p12.Dispose()
+            p12 = Open("TextBox4", "total = total + i")
+        Loop
+        Using p12
+            p12.TextBox4.Text = "total += i / 2"
+            p12.Button2.PerformClick()
+            Assert.Equal("CORRECT. ", p12.TextBox8.Text)
+            Dim total As Integer = CInt(p12.TextBox1.Text)
+            For i As Integer = CInt(p12.TextBox2.Text) To 1 Step -2
+                total += i \ 2
+            Next
+            Assert.Equal(4950, total)
         End Using
     End Sub
 
