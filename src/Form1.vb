@@ -177,10 +177,7 @@ Public Class Form1
             Timer1.Enabled = False
             attempts += 1
 
-            ' The cap of 5 is written here and in every other attempts check, apart from
-            ' attemptsMax, which is only used in messages. Changing the limit means changing every
-            ' one.
-            If attempts < 5 Then
+            If attempts < attemptsMax Then
                 Button1.Visible = True
                 Button1.Text = "Next Program"
                 TextBox8.Visible = True
@@ -279,7 +276,7 @@ Public Class Form1
                         TextBox8.Visible = True
                         TextBox8.Text = attempts & " out of " & attemptsMax & " attempts over. "
 
-                        If attempts < 5 Then
+                        If attempts < attemptsMax Then
                             Button1.Visible = True
                             Button1.Text = "Next Program"
                         Else
@@ -323,7 +320,7 @@ Public Class Form1
                         TextBox8.Visible = True
                         TextBox8.Text = attempts & " out of " & attemptsMax & " attempts over."
 
-                        If attempts < 5 Then
+                        If attempts < attemptsMax Then
                             Button1.Visible = True
                             Button1.Text = "Next Program"
                         Else
@@ -376,7 +373,7 @@ Public Class Form1
                         TextBox8.Visible = True
                         TextBox8.Text = attempts & " out of " & attemptsMax & " attempts over."
 
-                        If attempts < 5 Then
+                        If attempts < attemptsMax Then
                             Button1.Visible = True
                             Button1.Text = "Next Program"
                         Else
@@ -423,7 +420,7 @@ Public Class Form1
                         TextBox8.Visible = True
                         TextBox8.Text = attempts & " out of " & attemptsMax & " attempts over."
 
-                        If attempts < 5 Then
+                        If attempts < attemptsMax Then
                             Button1.Visible = True
                             Button1.Text = "Next Program"
                         Else
@@ -463,7 +460,7 @@ Public Class Form1
                         TextBox8.Visible = True
                         TextBox8.Text = attempts & " out of " & attemptsMax & " attempts over."
 
-                        If attempts < 5 Then
+                        If attempts < attemptsMax Then
                             Button1.Visible = True
                             Button1.Text = "Next Program"
                         Else
@@ -659,7 +656,7 @@ Public Class Form1
             TextBox6.ReadOnly = True
             TextBox8.Visible = True
 
-            If attempts < 5 Then
+            If attempts < attemptsMax Then
                 Button1.Visible = True
                 Button1.Text = "Next Program"
             Else
