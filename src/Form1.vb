@@ -619,9 +619,8 @@ Public Class Form1
         '1) confirm entry
         '2) exit
 
-        Dim ib1, ib2 As String
+        Dim ib1 As String
         ib1 = ""
-        ib2 = ""
 
         ' Stopping the timer first means a tick cannot time out the program and add a second
         ' attempt for the same program after Confirm.
